@@ -69,22 +69,25 @@ Public Class WritetoHistoryTable
 
         'Attempt to connect to MsSQL Server
         SQL_ConnPLCY.Open()
-        SQL_CmdPLCY = SQL_ConnPLCY.CreateCommand
-        SQL_CmdPLCY.CommandText = insertQueryPLCY
-        ' Values are passed as parameters, so quotes or commas in the test data cannot change the
-        ' SQL statement.
-        SQL_CmdPLCY.Parameters.AddWithValue("@CurrentPolicyNumber", CurPolLineOfBus)
-        SQL_CmdPLCY.Parameters.AddWithValue("@PolicyIdentifier", Data("PolicyIdentifier").ToString)
-        ' Created is sent as text in the machine's current-culture date format, not as a DateTime
-        ' value.
-        SQL_CmdPLCY.Parameters.AddWithValue("@Created", RunTime.ToString)
-        SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", Efd.ToString)
-        SQL_CmdPLCY.Parameters.AddWithValue("@Company", Company.ToString)
-        SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Agent.ToString)
-        SQL_CmdPLCY.Parameters.AddWithValue("@Premium", Premi)
-        resultPLCY = SQL_CmdPLCY.ExecuteNonQuery() 'Execute Insert Query with the parameters defined above
-        'Close SQL Connection
-        SQL_ConnPLCY.Close()
+        Try
+            SQL_CmdPLCY = SQL_ConnPLCY.CreateCommand
+            SQL_CmdPLCY.CommandText = insertQueryPLCY
+            ' Values are passed as parameters, so quotes or commas in the test data cannot change the
+            ' SQL statement.
+            SQL_CmdPLCY.Parameters.AddWithValue("@CurrentPolicyNumber", CurPolLineOfBus)
+            SQL_CmdPLCY.Parameters.AddWithValue("@PolicyIdentifier", Data("PolicyIdentifier").ToString)
+            ' Created is sent as text in the machine's current-culture date format, not as a DateTime
+            ' value.
+            SQL_CmdPLCY.Parameters.AddWithValue("@Created", RunTime.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", Efd.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Company", Company.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Agent.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Premium", Premi)
+            resultPLCY = SQL_CmdPLCY.ExecuteNonQuery() 'Execute Insert Query with the parameters defined above
+        Finally
+            'Close SQL Connection
+            SQL_ConnPLCY.Close()
+        End Try
 
     End Sub
 

@@ -63,4 +63,18 @@ Public Class HistoryTableTests
         Assert.Empty(Rows())
     End Sub
 
+    <Fact>
+    Public Sub FailedInsertThrowsAndStillClosesTheConnection()
+        Using db As New SqliteConnection("Data Source=MPL_TestData.db")
+            db.Open()
+            Dim drop = db.CreateCommand()
+            drop.CommandText = "DROP TABLE HistoryTable"
+            drop.ExecuteNonQuery()
+        End Using
+        Assert.Throws(Of SqliteException)(Function() WriteRow("PL-4", "80"))
+        SqliteConnection.ClearAllPools()
+        Dim openFiles = IO.Directory.GetFiles("/proc/self/fd").Select(Function(fd) New IO.FileInfo(fd).LinkTarget)
+        Assert.DoesNotContain(IO.Path.Combine(_work, "MPL_TestData.db"), openFiles)
+    End Sub
+
 End Class
