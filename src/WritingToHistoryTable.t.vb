@@ -40,22 +40,22 @@ Public Class WritetoHistoryTable
 
         'Naming parameters used to insert data on the History Table to be used later on for reporting purposes
 
-        Dim CurPolLineOfBus = Data("CurrentPolicyNumber").ToString
-        Dim PolIc = Data("PolicyIdentifier").ToString
-        Dim Efd = Data("EffectiveDate").ToString
+        Dim CurrentPolicyNumber = Data("CurrentPolicyNumber").ToString
+        Dim PolicyIdentifier = Data("PolicyIdentifier").ToString
+        Dim EffectiveDate = Data("EffectiveDate").ToString
         Dim Company = Data("Company").ToString
-        Dim Agent = Data("Underwriter").ToString
+        Dim Underwriter = Data("Underwriter").ToString
         ' CDbl throws if Premium is not numeric. "c2" turns it into currency text for the current
         ' culture, e.g. 1234.5 becomes "$1,234.50" under en-US, and that text is what gets stored.
-        Dim Premi = CDbl(Data("Premium")).ToString("c2")
+        Dim Premium = CDbl(Data("Premium")).ToString("c2")
         Dim RunTime = DateTime.Now
 
-        Log.WriteLine("Pol Number is: " + CurPolLineOfBus)
-        Log.WriteLine("Policy Identifier is: " + PolIc)
-        Log.WriteLine("Policy Effective Date is: " + Efd)
+        Log.WriteLine("Pol Number is: " + CurrentPolicyNumber)
+        Log.WriteLine("Policy Identifier is: " + PolicyIdentifier)
+        Log.WriteLine("Policy Effective Date is: " + EffectiveDate)
         Log.WriteLine("Policy Company is: " + Company)
-        Log.WriteLine("Policy Underwriter is: " + Agent)
-        Log.WriteLine("Premium: " + Premi)
+        Log.WriteLine("Policy Underwriter is: " + Underwriter)
+        Log.WriteLine("Premium: " + Premium)
 
         'insert query
         Dim insertQueryPLCY = "INSERT INTO HistoryTable (CurrentPolicyNumber, PolicyIdentifier, Created, EffectiveDate, Company, Underwriter, Premium) VALUES (@CurrentPolicyNumber, @PolicyIdentifier, @Created, @EffectiveDate, @Company, @Underwriter, @Premium)"
@@ -74,15 +74,15 @@ Public Class WritetoHistoryTable
             SQL_CmdPLCY.CommandText = insertQueryPLCY
             ' Values are passed as parameters, so quotes or commas in the test data cannot change the
             ' SQL statement.
-            SQL_CmdPLCY.Parameters.AddWithValue("@CurrentPolicyNumber", CurPolLineOfBus)
+            SQL_CmdPLCY.Parameters.AddWithValue("@CurrentPolicyNumber", CurrentPolicyNumber)
             SQL_CmdPLCY.Parameters.AddWithValue("@PolicyIdentifier", Data("PolicyIdentifier").ToString)
             ' Created is sent as text in the machine's current-culture date format, not as a DateTime
             ' value.
             SQL_CmdPLCY.Parameters.AddWithValue("@Created", RunTime.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", Efd.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", EffectiveDate.ToString)
             SQL_CmdPLCY.Parameters.AddWithValue("@Company", Company.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Agent.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@Premium", Premi)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Underwriter.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Premium", Premium)
             resultPLCY = SQL_CmdPLCY.ExecuteNonQuery() 'Execute Insert Query with the parameters defined above
         Finally
             'Close SQL Connection
