@@ -65,7 +65,6 @@ Public Class WritetoHistoryTable
         Dim SQL_ConnPLCY As New SqlConnection("Data Source=dbserver.example; Initial Catalog=MPL_TestData; Integrated Security=true;")
 
         Dim SQL_CmdPLCY As SqlCommand
-        Dim resultPLCY
 
         'Attempt to connect to MsSQL Server
         SQL_ConnPLCY.Open()
@@ -75,15 +74,15 @@ Public Class WritetoHistoryTable
             ' Values are passed as parameters, so quotes or commas in the test data cannot change the
             ' SQL statement.
             SQL_CmdPLCY.Parameters.AddWithValue("@CurrentPolicyNumber", CurrentPolicyNumber)
-            SQL_CmdPLCY.Parameters.AddWithValue("@PolicyIdentifier", Data("PolicyIdentifier").ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@PolicyIdentifier", PolicyIdentifier)
             ' Created is sent as text in the machine's current-culture date format, not as a DateTime
             ' value.
             SQL_CmdPLCY.Parameters.AddWithValue("@Created", RunTime.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", EffectiveDate.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@Company", Company.ToString)
-            SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Underwriter.ToString)
+            SQL_CmdPLCY.Parameters.AddWithValue("@EffectiveDate", EffectiveDate)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Company", Company)
+            SQL_CmdPLCY.Parameters.AddWithValue("@Underwriter", Underwriter)
             SQL_CmdPLCY.Parameters.AddWithValue("@Premium", Premium)
-            resultPLCY = SQL_CmdPLCY.ExecuteNonQuery() 'Execute Insert Query with the parameters defined above
+            SQL_CmdPLCY.ExecuteNonQuery() 'Execute Insert Query with the parameters defined above
         Finally
             'Close SQL Connection
             SQL_ConnPLCY.Close()
